@@ -1,0 +1,3 @@
+Public Class CRegistry
+
+End Class
